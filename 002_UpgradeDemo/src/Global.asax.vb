@@ -15,6 +15,11 @@ Partial Public Class [Global]
 		
 	End Sub
 	
+	'This call is required by the Web Form Designer.
+	<System.Diagnostics.DebuggerStepThrough()> _
+	Private Sub InitializeComponent()
+	End Sub
+	
 	''' <summary>
 	''' These handlers are wired up by name, so renaming one silently stops it from firing; all are
 	''' currently empty.
