@@ -1,4 +1,3 @@
-using System.Text;
 using System.Resources;
 using System.Threading;
 using System.Globalization;
@@ -31,7 +30,7 @@ namespace StringResources
             // The culture is passed explicitly, so the lookup uses LanguageID even if the thread
             // settings change; missing tokens return null and missing cultures fall back to
             // neutral resources.
-            return rm.GetString(TokenID, new System.Globalization.CultureInfo(this.LanguageID));
+            return rm.GetString(TokenID, new CultureInfo(this.LanguageID));
         }
     }
 }
